@@ -296,7 +296,7 @@ Partial Public Class FormMain
             ' Val stops at the trailing unit letter.
             If Val(LabTEMP.Text) <> 0 Then
                 ' Strips the trailing C or F before parsing.
-                temp = Left(LabTEMP.Text, Len(LabTEMP.Text) - 1) '干掉C or F
+                temp = Strings.Left(LabTEMP.Text, Len(LabTEMP.Text) - 1) '干掉C or F
                 isFristReadData = False
                 TEMPmax = Val(temp)
                 TEMPave = TEMPmax

@@ -660,6 +660,25 @@ err:
 
     End Sub
 
+    Private Sub readEmailConfig()
+        TBhost.Text = My.Settings.setHost
+        TBemail.Text = My.Settings.setEmail
+        TBname.Text = My.Settings.setName
+        TBpassword.Text = My.Settings.setPassword
+        TBreceiveEmail.Text = My.Settings.SetReceiv
+        TBprefix.Text = My.Settings.setPrefix
+    End Sub
+
+    Private Sub playWaveThread()
+        Dim wave As New PlaySound
+        wave.playMusic(txtTempreatureWave.Text)
+    End Sub
+
+    Private Sub playWaveThread2()
+        Dim wave As New PlaySound
+        wave.playMusic(txtHumidityWave.Text)
+    End Sub
+
     Private Sub radLoading_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radLoading.CheckedChanged
 
         If radLoading.Checked = True Then

@@ -474,6 +474,18 @@ Namespace My
                 Me("saveFileItems") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("en")>  _
+        Public Property DefaultLanguage() As String
+            Get
+                Return CType(Me("DefaultLanguage"),String)
+            End Get
+            Set
+                Me("DefaultLanguage") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

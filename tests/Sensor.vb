@@ -1,0 +1,44 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs FormMain on the stand-in sensor: the device file that TEMPERHUM_DEVICE names, settings
+''' back at their defaults, the language asked already.
+''' </summary>
+Module Sensor
+
+    Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "temperhum-tests")
+
+    Public Function NewForm(ByVal ParamArray readings() As String) As FormMain
+        Directory.CreateDirectory(Folder)
+        Dim device As String = Path.Combine(Folder, "device.txt")
+        File.WriteAllText(device, "devices 1" & vbLf & "eeprom 0 90 20 0 20 0" & vbLf & String.Join(vbLf, readings) & vbLf)
+        Environment.SetEnvironmentVariable("TEMPERHUM_DEVICE", device)
+        Settings.Default.Reset()
+        Settings.Default.firstRunProgramer = False
+        Settings.Default.SetFileDirectory = Folder
+        Return Open()
+    End Function
+
+    ''' <summary>Opens FormMain on the saved settings, its own reading timer held still.</summary>
+    Public Function Open() As FormMain
+        Dim form As New FormMain
+        form.Show()
+        form.TimerReading.Enabled = False
+        form.numRreadInterval.Value = 1
+        Return form
+    End Function
+
+    Public Sub Tick(ByVal timer As Timer)
+        GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>One reading shown: a tick starts the read thread, the next tick shows it.</summary>
+    Public Sub Read(ByVal form As FormMain)
+        Tick(form.TimerReading)
+        Threading.Thread.Sleep(300)
+        Tick(form.TimerReading)
+    End Sub
+
+End Module
