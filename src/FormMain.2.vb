@@ -135,6 +135,8 @@ Partial Public Class FormMain
         txtHumidityWave.Text = My.Settings.setWaveFileHum
         txtTempreatureWave.Text = My.Settings.SetWaveFileTemp
         RB_stop.Checked = True
+        RB_auto.Checked = My.Settings.runMode
+        RB_m.Checked = Not My.Settings.runMode
 
         chbWaveTempreatureEnable.Checked = My.Settings.TempWaveEnable
         chbWaveHumidity.Checked = My.Settings.HumWaveEnable

@@ -445,6 +445,62 @@ err:
 
     End Sub
 
+    Private Sub btnHumSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHumSave.Click
+        My.Settings.readInterval = numRreadInterval.Value
+        My.Settings.tempWaveUpper = Val(txtTempWaveUpper.Text)
+        My.Settings.tempWaveLower = Val(txtTempWavLower.Text)
+        My.Settings.HumWaveUpper = Val(txtHumWaveUpper.Text)
+        My.Settings.HumWaveLower = Val(txtHumWaveLower.Text)
+        tempWavUpper = My.Settings.tempWaveUpper
+        tempWaveLower = My.Settings.tempWaveLower
+        HumWaveUpper = My.Settings.HumWaveUpper
+        HumWaveLower = My.Settings.HumWaveLower
+        My.Settings.Save()
+    End Sub
+
+    Private Sub chbWaveTempreatureEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbWaveTempreatureEnable.CheckedChanged
+        My.Settings.TempWaveEnable = chbWaveTempreatureEnable.Checked
+        My.Settings.Save()
+    End Sub
+
+    Private Sub chbWaveHumidity_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbWaveHumidity.CheckedChanged
+        My.Settings.HumWaveEnable = chbWaveHumidity.Checked
+        My.Settings.Save()
+    End Sub
+
+    Private Sub btnTempWavBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTempWavBrowse.Click
+        Dim dialog As New OpenFileDialog
+        dialog.Filter = "Wave (*.wav)|*.wav"
+        If dialog.ShowDialog() = DialogResult.OK Then
+            txtTempreatureWave.Text = dialog.FileName
+            My.Settings.SetWaveFileTemp = dialog.FileName
+            My.Settings.Save()
+        End If
+    End Sub
+
+    Private Sub btnHumWaveBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHumWaveBrowse.Click
+        Dim dialog As New OpenFileDialog
+        dialog.Filter = "Wave (*.wav)|*.wav"
+        If dialog.ShowDialog() = DialogResult.OK Then
+            txtHumidityWave.Text = dialog.FileName
+            My.Settings.setWaveFileHum = dialog.FileName
+            My.Settings.Save()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Two seconds after the form has loaded, the automatic measure mode starts reading.
+    ''' </summary>
+    Private Sub TimerFirstLoad_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerFirstLoad.Tick
+        If isFormLoadOver Then
+            fistLoadTimeCount = fistLoadTimeCount + 1
+            If fistLoadTimeCount >= 2 Then
+                TimerFirstLoad.Enabled = False
+                If RB_auto.Checked Then btnReading.PerformClick()
+            End If
+        End If
+    End Sub
+
     Private Sub RB_auto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB_auto.CheckedChanged
         If RB_auto.Checked = True Then
             My.Settings.runMode = True

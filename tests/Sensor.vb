@@ -21,12 +21,16 @@ Module Sensor
         Return Open()
     End Function
 
-    ''' <summary>Opens FormMain on the saved settings, its own reading timer held still.</summary>
+    ''' <summary>
+    ''' Opens FormMain on the saved settings, its own reading timer held still; one tick starts
+    ''' the first read thread.
+    ''' </summary>
     Public Function Open() As FormMain
         Dim form As New FormMain
         form.Show()
         form.TimerReading.Enabled = False
         form.numRreadInterval.Value = 1
+        Tick(form.TimerReading)
         Return form
     End Function
 
@@ -34,9 +38,8 @@ Module Sensor
         GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>One reading shown: a tick starts the read thread, the next tick shows it.</summary>
+    ''' <summary>One reading shown: a tick shows what the last read thread read, and starts another.</summary>
     Public Sub Read(ByVal form As FormMain)
-        Tick(form.TimerReading)
         Threading.Thread.Sleep(300)
         Tick(form.TimerReading)
     End Sub
