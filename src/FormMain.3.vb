@@ -262,9 +262,9 @@ err:
                 Dim threadReadHUM As Thread ''定義執行緒
 
                 threadReadHUM = New Thread(AddressOf Me.threadReadHUMSub)
-                threadReadHUM.Start()
                 ' The Tick only starts another read once threadReadHUMSub clears this flag.
                 threadFlag = True
+                threadReadHUM.Start()
 
 
             End If
