@@ -334,17 +334,6 @@ err:
         If My.Computer.FileSystem.DirectoryExists(Path) = False Then
             My.Computer.FileSystem.CreateDirectory(Path)
         End If
-        ' A header is written only when the file is first created, and the row counter restarts
-        ' with it.
-        If System.IO.File.Exists(dataFileName) = False Then
-
-
-            ListNo = 1 ''每創建新的檔案 清空計數
-
-            My.Computer.FileSystem.WriteAllText(dataFileName, indexHtValue(htShowText, "NO") & "  ," & indexHtValue(htShowText, "time") & "  ," & indexHtValue(htShowText, "Temp") & "  , " & indexHtValue(htShowText, "Hum") & "  , " & indexHtValue(htShowText, "DEW") & vbCrLf, True)
-
-        End If
-
         ' An empty or non-numeric box gives 0, so every row triggers a rollover.
         If ListNo > Val(cboSaveFileItems.Text) Then
 
@@ -361,11 +350,48 @@ err:
         End If
 
 
+        ' A header is written only when the file is first created, and the row counter restarts
+        ' with it.
+        If System.IO.File.Exists(dataFileName) = False Then
+
+
+            ListNo = 1 ''每創建新的檔案 清空計數
+
+            My.Computer.FileSystem.WriteAllText(dataFileName, indexHtValue(htShowText, "NO") & "  ," & indexHtValue(htShowText, "time") & "  ," & indexHtValue(htShowText, "Temp") & "  , " & indexHtValue(htShowText, "Hum") & "  , " & indexHtValue(htShowText, "DEW") & vbCrLf, True)
+
+        End If
+
         If System.IO.File.Exists(dataFileName) = True Then
             My.Computer.FileSystem.WriteAllText(dataFileName, ListNo & ", " & strdate & ", " & LabTEMP.Text & ", " & LabHUM.Text & ", " & LabDEW.Text & vbCrLf, True)
 
         End If
 
+    End Sub
+
+    Private Sub RB_recording_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB_recording.CheckedChanged
+        If RB_recording.Checked = True Then
+            btnReading.PerformClick()
+        End If
+    End Sub
+
+    Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
+        Dim dialog As New FolderBrowserDialog
+        dialog.SelectedPath = txtSaveDirectry.Text
+        If dialog.ShowDialog() = DialogResult.OK Then
+            txtSaveDirectry.Text = dialog.SelectedPath
+            My.Settings.SetFileDirectory = dialog.SelectedPath
+            My.Settings.Save()
+            dataFileName = String.Empty ''下一筆資料寫入新資料夾的新檔案
+        End If
+    End Sub
+
+    Private Sub btnFileSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFileSaveItem.Click
+        My.Settings.saveFileItems = Val(cboSaveFileItems.Text)
+        My.Settings.Save()
+    End Sub
+
+    Private Sub btnShowFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowFolder.Click
+        Process.Start("explorer.exe", txtSaveDirectry.Text)
     End Sub
 
     Private Sub NUD_read_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -733,6 +759,16 @@ err:
     Private Sub playWaveThread2()
         Dim wave As New PlaySound
         wave.playMusic(txtHumidityWave.Text)
+    End Sub
+
+    Private Sub chbtemperature_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbtemperature.CheckedChanged
+        My.Settings.loadTemperatrueCurve = chbtemperature.Checked
+        My.Settings.Save()
+    End Sub
+
+    Private Sub chbHumidity_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbHumidity.CheckedChanged
+        My.Settings.loadHumCurve = chbHumidity.Checked
+        My.Settings.Save()
     End Sub
 
     Private Sub radLoading_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radLoading.CheckedChanged
