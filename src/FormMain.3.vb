@@ -276,6 +276,23 @@ err:
     End Sub
 
 
+    ''' <summary>
+    ''' Writes the type mark 90 and each offset as its whole part plus 20 and its tenths, in the
+    ''' form Form1_Load reads them back: -1.5 is written as 18 and 5.
+    ''' </summary>
+    Private Sub btnWriteType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteType.Click
+        Dim temp As Integer = CInt(Val(txtTempreatureCalibration.Text) * 10)
+        Dim hum As Integer = CInt(Val(txtHumidityCalibration.Text) * 10)
+        id(0) = 90
+        id(1) = Math.Floor(temp / 10) + 20
+        id(2) = temp - Math.Floor(temp / 10) * 10
+        id(3) = Math.Floor(hum / 10) + 20
+        id(4) = hum - Math.Floor(hum / 10) * 10
+        EntryAPI.EMyWriteEP(id(0), id(1), id(2), id(3), id(4))
+        HumTEMPCalibration = id(1) + id(2) / 10 - 20
+        HumHUMCalibration = id(3) + id(4) / 10 - 20
+    End Sub
+
     Private Sub RB1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB1.CheckedChanged
 
         isFristReadData = True
@@ -606,6 +623,23 @@ err:
 
     End Sub
 
+    Private Sub rabAlarmSend_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rabAlarmSend.CheckedChanged
+        Timer_email.Enabled = True
+        If rabAlarmSend.Checked = True Then
+            My.Settings.SenMailMode = 1
+            My.Settings.Save()
+        End If
+    End Sub
+
+    Private Sub chbAutoTest_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbAutoTest.CheckedChanged
+        If chbAutoTest.Checked = True Then
+            My.Settings.TestEmailCount = 0 ''測試開始 計數清0
+            My.Settings.Save()
+        Else
+            readEmailConfig() ''測試中未儲存的帳號設定 還原
+        End If
+    End Sub
+
     Private Sub numEmail_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numEmail.ValueChanged
 
         SendMailTick = numEmail.Value
@@ -737,7 +771,7 @@ err:
 
         My.Settings.SetReceiv = TBreceiveEmail.Text
         My.Settings.setPrefix = TBprefix.Text
-        My.Settings.xEmailINT = numEmail.Value
+        My.Settings.sendMailInterval = numEmail.Value
         My.Settings.Save()
 
     End Sub
