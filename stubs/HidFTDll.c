@@ -35,8 +35,10 @@ static int load(void)
     return 1;
 }
 
+/* Readings start again from the first one at each detection. */
 int EMyDetectDevice(long long myhwnd)
 {
+    next_reading = 0;
     load();
     return devices;
 }
