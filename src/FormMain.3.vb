@@ -281,13 +281,13 @@ err:
     ''' form Form1_Load reads them back: -1.5 is written as 18 and 5.
     ''' </summary>
     Private Sub btnWriteType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteType.Click
-        Dim temp As Integer = CInt(Val(txtTempreatureCalibration.Text) * 10)
-        Dim hum As Integer = CInt(Val(txtHumidityCalibration.Text) * 10)
+        Dim temp As Integer = CInt(Val(txtTempreatureCalibration.Text) * 10) + 200 ''偏移量 + 20 以 0.1 為單位
+        Dim hum As Integer = CInt(Val(txtHumidityCalibration.Text) * 10) + 200
         id(0) = 90
-        id(1) = Math.Floor(temp / 10) + 20
-        id(2) = temp - Math.Floor(temp / 10) * 10
-        id(3) = Math.Floor(hum / 10) + 20
-        id(4) = hum - Math.Floor(hum / 10) * 10
+        id(1) = temp \ 10
+        id(2) = temp Mod 10
+        id(3) = hum \ 10
+        id(4) = hum Mod 10
         EntryAPI.EMyWriteEP(id(0), id(1), id(2), id(3), id(4))
         HumTEMPCalibration = id(1) + id(2) / 10 - 20
         HumHUMCalibration = id(3) + id(4) / 10 - 20
