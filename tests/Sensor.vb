@@ -15,7 +15,10 @@ Module Sensor
         Dim device As String = Path.Combine(Folder, "device.txt")
         File.WriteAllText(device, "devices 1" & vbLf & "eeprom 0 90 20 0 20 0" & vbLf & String.Join(vbLf, readings) & vbLf)
         Environment.SetEnvironmentVariable("TEMPERHUM_DEVICE", device)
-        Settings.Default.Reset()
+        ' Mono's Reset keeps what was saved: each setting is given its default value instead.
+        For Each setting As Configuration.SettingsProperty In Settings.Default.Properties
+            Settings.Default(setting.Name) = ComponentModel.TypeDescriptor.GetConverter(setting.PropertyType).ConvertFromInvariantString(setting.DefaultValue)
+        Next
         Settings.Default.firstRunProgramer = False
         Settings.Default.SetFileDirectory = Folder
         Return Open()
