@@ -340,7 +340,7 @@ err:
 
             dataFileName = Path & "\HidTEMPerHUM_" & Date.Now.Year & "Y" & Date.Now.Month & "M" & Date.Now.Day & "D" & Date.Now.Hour & "h" & Date.Now.Minute & "m" & Date.Now.Second & "s"
 
-            dataFileName = dataFileName & ".csv" ''每次按開始記錄的時候 檔名是由當前時間來組成的
+            dataFileName = System.IO.Path.GetFullPath(dataFileName & ".csv") ''每次按開始記錄的時候 檔名是由當前時間來組成的
 
 
         End If
@@ -361,7 +361,7 @@ err:
 
             dataFileName = Path & "\HidTEMPerHUM_" & Date.Now.Year & "Y" & Date.Now.Month & "M" & Date.Now.Day & "D" & Date.Now.Hour & "h" & Date.Now.Minute & "m" & Date.Now.Second & "s"
 
-            dataFileName = dataFileName & ".csv" ''每次按開始記錄的時候 檔名是由當前時間來組成的
+            dataFileName = System.IO.Path.GetFullPath(dataFileName & ".csv") ''每次按開始記錄的時候 檔名是由當前時間來組成的
 
 
         End If
@@ -408,7 +408,7 @@ err:
     End Sub
 
     Private Sub btnShowFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowFolder.Click
-        Process.Start("explorer.exe", txtSaveDirectry.Text)
+        Process.Start("explorer.exe", """" & txtSaveDirectry.Text & """")
     End Sub
 
     Private Sub NUD_read_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -2,10 +2,12 @@ Public Class LogTests
 
     <Fact>
     Public Sub RecordingFillsTheTableAndANewCsvFileAfterTheChosenNumberOfRecords()
-        Dim logs As String = Path.Combine(Folder, "logs")
+        Dim logs As String = Path.Combine(Folder, "logs", "csv")
         If Directory.Exists(logs) Then Directory.Delete(logs, True)
         Using form = NewForm("20 50")
-            form.txtSaveDirectry.Text = logs
+            ' Relative and with backslashes, as the default folder C:\HidTEMPerHUM is under Mono.
+            Environment.CurrentDirectory = Folder
+            form.txtSaveDirectry.Text = "logs\csv"
             form.cboSaveFileItems.Text = "2"
             form.btnFileSaveItem.PerformClick()
             form.RB_recording.Checked = True
@@ -38,6 +40,7 @@ Public Class LogTests
         Dim searchPath As String = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", bin & ":" & searchPath)
         Using form = NewForm("20 50")
+            form.txtSaveDirectry.Text = "C:\HidTEMPerHUM"
             form.btnShowFolder.PerformClick()
         End Using
         Environment.SetEnvironmentVariable("PATH", searchPath)
@@ -45,7 +48,7 @@ Public Class LogTests
             If File.Exists(called) Then Exit For
             Threading.Thread.Sleep(100)
         Next
-        Assert.Equal(Folder, File.ReadAllText(called).Trim())
+        Assert.Equal("C:\HidTEMPerHUM", File.ReadAllText(called).Trim())
     End Sub
 
     <Fact>
