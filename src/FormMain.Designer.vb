@@ -1291,6 +1291,7 @@ Partial Class FormMain
         'NotifyIcon1
         '
         Me.NotifyIcon1.ContextMenuStrip = Me.ContextMenuStrip1
+        Me.NotifyIcon1.Icon = Me.Icon
         Me.NotifyIcon1.Text = "TEMPerHUM"
         '
         'ContextMenuStrip1
