@@ -272,6 +272,7 @@ Partial Public Class FormMain
 
 
         curTime = GetTimeStyle()
+        SaveData(curTime)
         If RB_recording.Checked = True Then
 
             Try
@@ -289,7 +290,6 @@ Partial Public Class FormMain
         End If
 
 
-        SaveData(curTime)
         ListNo += 1
 
         If isFristReadData Then

@@ -16,6 +16,8 @@ Public Class LogTests
             Threading.Thread.Sleep(1000)
             Read(form)
             Assert.Equal("20.00C", form.DataGridView1.Rows(2).Cells(2).Value)
+            ' The third reading starts the second file, and its row is numbered as its CSV row.
+            Assert.Equal(1L, form.DataGridView1.Rows(2).Cells(0).Value)
         End Using
         Assert.Equal(2, Settings.Default.saveFileItems)
         Dim files() As String = Directory.GetFiles(logs, "*.csv")
