@@ -571,28 +571,29 @@ err:
         mail.Host = Mhost
         mail.UseDefaultCredentials = False
         mail.Credentials = New NetworkCredential(Mname, Mpassword)
+        ' The server must take STARTTLS, so the user name and password never go out in clear.
+        mail.EnableSsl = True
 
         mail.DeliveryMethod = SmtpDeliveryMethod.Network
 
 
 
-        ' Sender and recipient come from the text boxes, not from the Mreceive parameter.
-        Dim message As New MailMessage(TBemail.Text, TBreceiveEmail.Text)
-
-        message.Subject = Msubject
-
-        message.Body = Mbody
-        message.BodyEncoding = System.Text.Encoding.UTF8
-        ' The body is sent as UTF-8 HTML.
-        message.IsBodyHtml = True
-
-
-
         Try
+            ' Sender and recipient come from the text boxes, not from the Mreceive parameter. An
+            ' empty or malformed address fails here and is counted like a failed send.
+            Dim message As New MailMessage(TBemail.Text, TBreceiveEmail.Text)
+
+            message.Subject = Msubject
+
+            message.Body = Mbody
+            message.BodyEncoding = System.Text.Encoding.UTF8
+            ' The body is sent as UTF-8 HTML.
+            message.IsBodyHtml = True
 
             ' Send blocks the calling thread until the server answers or fails. Any exception is
             ' counted, not rethrown.
             mail.Send(message)
+            message.Dispose()
             Me.TotalSend_ok = TotalSend_ok + 1 ''成功的寄出e-mail 計數+1
             If chbAutoTest.Checked = True Then
                 My.Settings.TestEmailCount = My.Settings.TestEmailCount + 1
@@ -601,6 +602,8 @@ err:
 
         Catch e As Exception
             Totalsend_err = Totalsend_err + 1 ''失敗的寄出e-mail 計數+1
+        Finally
+            mail.Dispose()
         End Try
     End Sub
 
