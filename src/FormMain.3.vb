@@ -467,7 +467,7 @@ err:
         ' A value between -1 and 0 gets sign bit 0 here, because Val("-0") is 0.
         If (MyDotValue >= 0) And (MyDotValue <= 8) Then
             test_str = test_str & "0"
-        ElseIf (MyDotValue >= -8) Or (MyDotValue <= -1) Then
+        ElseIf (MyDotValue >= -8) And (MyDotValue <= -1) Then
 
             test_str = test_str & "1"
             MyDotValue = 0 - MyDotValue
