@@ -6,7 +6,7 @@ Imports System.Runtime.InteropServices
 ''' </summary>
 Module EntryAPI
     Public Declare Function EMyDetectDevice Lib "HidFTDll.dll" _
-    (ByVal myhwnd As Long) As Int32
+    (ByVal myhwnd As IntPtr) As Int32
     ''' <summary>
     ''' pcBuffer is passed ByRef as an ANSI BSTR, so the DLL can replace the caller's string.
     ''' </summary>

@@ -36,7 +36,7 @@ static int load(void)
 }
 
 /* Readings start again from the first one at each detection. */
-int EMyDetectDevice(long long myhwnd)
+int EMyDetectDevice(void *myhwnd)
 {
     next_reading = 0;
     load();
