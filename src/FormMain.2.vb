@@ -22,7 +22,7 @@ Partial Public Class FormMain
     Public Shared curveNO As Integer = 0
 
     Public Sub mySleep(ByVal count As Integer)
-        Thread.Sleep(1)
+        Thread.Sleep(count)
     End Sub
 
     ''' <summary>
