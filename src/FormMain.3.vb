@@ -581,19 +581,19 @@ err:
         Try
             ' Sender and recipient come from the text boxes, not from the Mreceive parameter. An
             ' empty or malformed address fails here and is counted like a failed send.
-            Dim message As New MailMessage(TBemail.Text, TBreceiveEmail.Text)
+            Using message As New MailMessage(TBemail.Text, TBreceiveEmail.Text)
 
-            message.Subject = Msubject
+                message.Subject = Msubject
 
-            message.Body = Mbody
-            message.BodyEncoding = System.Text.Encoding.UTF8
-            ' The body is sent as UTF-8 HTML.
-            message.IsBodyHtml = True
+                message.Body = Mbody
+                message.BodyEncoding = System.Text.Encoding.UTF8
+                ' The body is sent as UTF-8 HTML.
+                message.IsBodyHtml = True
 
-            ' Send blocks the calling thread until the server answers or fails. Any exception is
-            ' counted, not rethrown.
-            mail.Send(message)
-            message.Dispose()
+                ' Send blocks the calling thread until the server answers or fails. Any exception
+                ' is counted, not rethrown.
+                mail.Send(message)
+            End Using
             Me.TotalSend_ok = TotalSend_ok + 1 ''成功的寄出e-mail 計數+1
             If chbAutoTest.Checked = True Then
                 My.Settings.TestEmailCount = My.Settings.TestEmailCount + 1
