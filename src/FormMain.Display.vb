@@ -41,7 +41,7 @@ Partial Public Class FormMain
         Return Nothing
     End Function
 
-    Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim I As Integer
 
         ' The language must be chosen before ReadDefaultLanguage so the first run loads the chosen

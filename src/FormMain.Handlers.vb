@@ -161,7 +161,7 @@ err:
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerReading.Tick
+    Private Sub TimerReading_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerReading.Tick
 
         Me.timeReadCount = Me.timeReadCount + 1
 
@@ -278,7 +278,7 @@ err:
 
     ''' <summary>
     ''' Writes the type mark 90 and each offset as its whole part plus 20 and its tenths, in the
-    ''' form Form1_Load reads them back: -1.5 is written as 18 and 5.
+    ''' form FormMain_Load reads them back: -1.5 is written as 18 and 5.
     ''' </summary>
     Private Sub btnWriteType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteType.Click
         Dim temp As Integer = CInt(Val(txtTempreatureCalibration.Text) * 10) + 200 ''偏移量 + 20 以 0.1 為單位
@@ -306,7 +306,7 @@ err:
         My.Settings.Save()
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
+    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
 
         TimerReading.Enabled = False
         btnStop.Enabled = False
@@ -315,7 +315,7 @@ err:
         btnStop.ForeColor = Color.Blue
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReading.Click
+    Private Sub btnReading_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReading.Click
 
         LabTEMP.Text = indexHtValue(htShowText, "waiting")
         LabHUM.Text = indexHtValue(htShowText, "waiting")
@@ -481,7 +481,7 @@ err:
 
     End Function
 
-    Private Sub numREADint_ValueChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numRreadInterval.ValueChanged
+    Private Sub numRreadInterval_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numRreadInterval.ValueChanged
 
         ReadingInterval = numRreadInterval.Value
 
@@ -607,7 +607,7 @@ err:
         End Try
     End Sub
 
-    Private Sub RBemailStop_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rabSenMailStop.CheckedChanged
+    Private Sub rabSenMailStop_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rabSenMailStop.CheckedChanged
 
         If rabSenMailStop.Checked = True Then
             My.Settings.SenMailMode = 0
@@ -615,7 +615,7 @@ err:
         End If
     End Sub
 
-    Private Sub RBemailSend_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rabRportSend.CheckedChanged
+    Private Sub rabRportSend_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rabRportSend.CheckedChanged
         ' The email timer is enabled whenever this option changes, in either direction.
         Timer_email.Enabled = True
         If rabRportSend.Checked = True Then
@@ -757,7 +757,7 @@ err:
 
     End Sub
 
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMailSave.Click
+    Private Sub btnMailSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMailSave.Click
         ''儲存郵件設置
         My.Settings.AlarmUperTemp = Val(txtAlarmUperTemp.Text)
         My.Settings.AlarmLowerTemp = Val(txtAlarmLowerTemp.Text)
