@@ -47,7 +47,7 @@ Partial Public Class FormMain
         ' The language must be chosen before ReadDefaultLanguage so the first run loads the chosen
         ' texts.
         If My.Settings.firstRunProgramer Then
-            Dim firstSelectLanguage As New FormFirsSelectLanguage
+            Dim firstSelectLanguage As New FormFirstSelectLanguage
             firstSelectLanguage.ShowDialog()
         End If
 
@@ -254,18 +254,18 @@ Partial Public Class FormMain
         Return DewPoint
     End Function
 
-    Public Sub showTempreatureAndHumidity(InTempereature As Decimal, InHumidity As Decimal)
+    Public Sub showTemperatureAndHumidity(InTemperature As Decimal, InHumidity As Decimal)
         CheckForIllegalCrossThreadCalls = False
         If Not UnitCorF Then
-            InTempereature = (InTempereature * 9) / 5 + 32
-            LabTEMP.Text = Format(InTempereature, "0.00") & "F"
+            InTemperature = (InTemperature * 9) / 5 + 32
+            LabTEMP.Text = Format(InTemperature, "0.00") & "F"
         Else
-            LabTEMP.Text = Format(InTempereature, "0.00") & "C"
+            LabTEMP.Text = Format(InTemperature, "0.00") & "C"
         End If
 
         LabHUM.Text = Format(InHumidity, "0.00")
         ' UnitCorF tells DewPoint which unit the possibly converted temperature is in.
-        LabDEW.Text = Format(DewPoint(InTempereature, InHumidity, UnitCorF), "0.00")
+        LabDEW.Text = Format(DewPoint(InTemperature, InHumidity, UnitCorF), "0.00")
 
         Dim curTime As String
         Dim temp As String
@@ -292,14 +292,14 @@ Partial Public Class FormMain
 
         ListNo += 1
 
-        If isFristReadData Then
+        If isFirstReadData Then
 
             ' Statistics stay unseeded until the displayed temperature parses to a nonzero value;
             ' Val stops at the trailing unit letter.
             If Val(LabTEMP.Text) <> 0 Then
                 ' Strips the trailing C or F before parsing.
                 temp = Strings.Left(LabTEMP.Text, Len(LabTEMP.Text) - 1) '干掉C or F
-                isFristReadData = False
+                isFirstReadData = False
                 TEMPmax = Val(temp)
                 TEMPave = TEMPmax
                 TEMPmin = TEMPmax
@@ -317,15 +317,15 @@ Partial Public Class FormMain
         Else
             ' Each new reading takes half the weight, so this is not the mean of all readings.
             ' Example: 20, 22, 24 give 21, then 22.5.
-            TEMPave = (InTempereature + TEMPave) / 2
+            TEMPave = (InTemperature + TEMPave) / 2
             Lab_AV.Text = indexHtValue(htShowText, "AvgTemp") & Format(TEMPave, "0.00")
-            ' InTempereature is in the displayed unit here (converted at the top), matching the
+            ' InTemperature is in the displayed unit here (converted at the top), matching the
             ' unit TEMPmax was seeded with.
-            If InTempereature > TEMPmax Then
-                TEMPmax = InTempereature
+            If InTemperature > TEMPmax Then
+                TEMPmax = InTemperature
                 Lab_max.Text = indexHtValue(htShowText, "MaxTemp") & Format(TEMPmax, "0.00")
-            ElseIf InTempereature < TEMPmin Then
-                TEMPmin = InTempereature
+            ElseIf InTemperature < TEMPmin Then
+                TEMPmin = InTemperature
                 Lab_min.Text = indexHtValue(htShowText, "MinTemp") & Format(TEMPmin, "0.00")
             End If
 

@@ -124,7 +124,7 @@ err:
     ''' Parses hex text right to left, e.g. "1F" = 15 + 1 * 16 = 31. An unrecognised character
     ''' resets the total to 0, but digits to its left still add. Empty text gives 0.
     ''' </summary>
-    Public Function HexToBcd(ByVal str As String) As Double
+    Public Function HexToDec(ByVal str As String) As Double
 
         Dim i, j As Integer
         Dim strVar As String
@@ -134,21 +134,21 @@ err:
             strVar = Mid(str, j - i, 1)
             Select Case strVar
                 Case "a", "A"
-                    HexToBcd = HexToBcd + 10 * 16 ^ i
+                    HexToDec = HexToDec + 10 * 16 ^ i
                 Case "b", "B"
-                    HexToBcd = HexToBcd + 11 * 16 ^ i
+                    HexToDec = HexToDec + 11 * 16 ^ i
                 Case "c", "C"
-                    HexToBcd = HexToBcd + 12 * 16 ^ i
+                    HexToDec = HexToDec + 12 * 16 ^ i
                 Case "d", "D"
-                    HexToBcd = HexToBcd + 13 * 16 ^ i
+                    HexToDec = HexToDec + 13 * 16 ^ i
                 Case "e", "E"
-                    HexToBcd = HexToBcd + 14 * 16 ^ i
+                    HexToDec = HexToDec + 14 * 16 ^ i
                 Case "f", "F"
-                    HexToBcd = HexToBcd + 15 * 16 ^ i
+                    HexToDec = HexToDec + 15 * 16 ^ i
                 Case "0" To "9"
-                    HexToBcd = HexToBcd + Val(strVar) * 16 ^ i
+                    HexToDec = HexToDec + Val(strVar) * 16 ^ i
                 Case Else
-                    HexToBcd = 0
+                    HexToDec = 0
             End Select
         Next
     End Function
@@ -205,7 +205,7 @@ err:
                     ' HumTEMP.
                     HumTEMP = HumTEMP + HumTEMPCalibration '溫度校正
                     HumHUM = HumHUM + HumHUMCalibration  '濕度校正
-                    Call showTempreatureAndHumidity(CDec(HumTEMP), CDec(HumHUM))
+                    Call showTemperatureAndHumidity(CDec(HumTEMP), CDec(HumHUM))
 
                     If Read_flag = False Then
                         LabTEMP.ForeColor = Color.Red
@@ -295,7 +295,7 @@ err:
 
     Private Sub RB1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB1.CheckedChanged
 
-        isFristReadData = True
+        isFirstReadData = True
         If RB1.Checked = True Then
             My.Settings.Temp_UnitCF = True
         Else
@@ -418,7 +418,7 @@ err:
     End Sub
     'Input: the string of number
     'Output: return BCD value
-    Public Function getConverResualt(ByVal txt As String) As Double ''返回十六進制的溫度字串
+    Public Function getConvertResult(ByVal txt As String) As Double ''返回十六進制的溫度字串
 
         ' Packs Val(txt) into one byte as a bit string: sign bit, the low three bits of the
         ' integer part, then four bits holding the last digit of the text. For example, "2.5"
@@ -536,8 +536,8 @@ err:
     ''' </summary>
     Private Sub TimerFirstLoad_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerFirstLoad.Tick
         If isFormLoadOver Then
-            fistLoadTimeCount = fistLoadTimeCount + 1
-            If fistLoadTimeCount >= 2 Then
+            firstLoadTimeCount = firstLoadTimeCount + 1
+            If firstLoadTimeCount >= 2 Then
                 TimerFirstLoad.Enabled = False
                 If RB_auto.Checked Then btnReading.PerformClick()
             End If
@@ -555,7 +555,7 @@ err:
 
     End Sub
 
-    Private Sub sendEmial(ByVal Mhost As String _
+    Private Sub sendEmail(ByVal Mhost As String _
                           , ByVal Mname As String _
                           , ByVal Mpassword As String _
                           , ByVal Mreceive As String _
@@ -696,7 +696,7 @@ err:
                 End If
                 ErrorProviderEmail.SetError(Me.TBreceiveEmail, "")
 
-                sendEmial(TBhost.Text, TBname.Text, TBpassword.Text, TBreceiveEmail.Text, str2, bgstr) ''執行發送郵件函數
+                sendEmail(TBhost.Text, TBname.Text, TBpassword.Text, TBreceiveEmail.Text, str2, bgstr) ''執行發送郵件函數
 
                 Lab_sendemailsubject.Text = indexHtValue(htShowText, "sendSubject") & str2
 
@@ -741,7 +741,7 @@ err:
                     End If
                     ErrorProviderEmail.SetError(Me.TBreceiveEmail, "")
 
-                    sendEmial(TBhost.Text, TBname.Text, TBpassword.Text, TBreceiveEmail.Text, str2, bgstr) ''執行發送郵件函數
+                    sendEmail(TBhost.Text, TBname.Text, TBpassword.Text, TBreceiveEmail.Text, str2, bgstr) ''執行發送郵件函數
 
                     Lab_sendemailsubject.Text = indexHtValue(htShowText, "sendSubject") & str2
 

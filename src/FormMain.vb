@@ -101,8 +101,8 @@ Partial Public Class FormMain
     Private HumWaveLower As Integer
 
     '2012-7-7 新增加的welcome版本
-    Private isFristReadData As Boolean = True
-    Private fistLoadTimeCount As Integer = 0
+    Private isFirstReadData As Boolean = True
+    Private firstLoadTimeCount As Integer = 0
     Private isFormLoadOver As Boolean = False
 
 

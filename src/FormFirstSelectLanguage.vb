@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Asked on the first start only: the chosen language becomes the default one.
 ''' </summary>
-Public Class FormFirsSelectLanguage
+Public Class FormFirstSelectLanguage
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents cboLanguage As System.Windows.Forms.ComboBox
@@ -33,14 +33,14 @@ Public Class FormFirsSelectLanguage
         Me.btnOK.TabIndex = 1
         Me.btnOK.Text = "OK"
         '
-        'FormFirsSelectLanguage
+        'FormFirstSelectLanguage
         '
         Me.AcceptButton = Me.btnOK
         Me.ClientSize = New System.Drawing.Size(290, 46)
         Me.Controls.Add(Me.cboLanguage)
         Me.Controls.Add(Me.btnOK)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
-        Me.Name = "FormFirsSelectLanguage"
+        Me.Name = "FormFirstSelectLanguage"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Language / 語言"
         Me.ResumeLayout(False)
