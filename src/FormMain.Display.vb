@@ -51,10 +51,10 @@ Partial Public Class FormMain
             firstSelectLanguage.ShowDialog()
         End If
 
-        Dim cc = LanguageSwitch.ReadDefaultLanguage()
+        Dim language = LanguageSwitch.ReadDefaultLanguage()
 
-        LanguageSwitch.getNames(Me, cc)
-        htShowText = LanguageSwitch.ReadShowTextResource(Me.Name, cc)
+        LanguageSwitch.getNames(Me, language)
+        htShowText = LanguageSwitch.ReadShowTextResource(Me.Name, language)
         DataGridView1.Columns.Clear()
         DataGridView1.Columns.Add("NO", indexHtValue(htShowText, "NO"))
         DataGridView1.Columns.Add("time", indexHtValue(htShowText, "time"))
@@ -99,15 +99,15 @@ Partial Public Class FormMain
         End If
 
 
-        Dim CurrentDev As Integer
-        CurrentDev = EntryAPI.EMyDetectDevice(Me.Handle)
+        Dim deviceCount As Integer
+        deviceCount = EntryAPI.EMyDetectDevice(Me.Handle)
 
-        For I = 1 To CurrentDev
+        For I = 1 To deviceCount
             cb_COM.Items.Add("Device " & I)
         Next I
 
         ' Device names shown start at 1, while the selection index and EMySetCurrentDev use 0.
-        If CurrentDev > 0 Then
+        If deviceCount > 0 Then
             cb_COM.Text = 1
             cb_COM.SelectedIndex = 0
             EntryAPI.EMySetCurrentDev(0)
@@ -157,7 +157,7 @@ Partial Public Class FormMain
 
         ' Calibration is read from the device only when one was detected; otherwise both offsets
         ' show 0.
-        If CurrentDev > 0 Then
+        If deviceCount > 0 Then
             EntryAPI.EMyReadEP(upd(0), upd(1), upd(2), upd(3), upd(4), upd(5))
             ' A calibration byte pair counts only when the whole part lies in 10..29, giving an
             ' offset from -10 to 9.9. Example: 21 and 5 give 21 + 0.5 - 20 = 1.5.
@@ -189,7 +189,7 @@ Partial Public Class FormMain
 
         For j As Integer = 0 To cboLanguageList.Items.Count - 1
             ' Selects the list entry whose column 1 matches the language loaded above.
-            If CType(cboLanguageList.DataSource, DataTable).Rows(j).Item(1) = cc Then
+            If CType(cboLanguageList.DataSource, DataTable).Rows(j).Item(1) = language Then
                 cboLanguageList.SelectedIndex = j
                 Exit For
             End If

@@ -332,13 +332,13 @@ err:
     End Sub
 
     Sub SaveData(ByVal strdate As String)
-        Dim Path As String = Me.txtSaveDirectry.Text
+        Dim folder As String = Me.txtSaveDirectry.Text
 
         ' The name is built once per session from the current time with unpadded fields, so two
         ' files started in the same second share a name.
         If dataFileName = String.Empty Then
 
-            dataFileName = Path & "\HidTEMPerHUM_" & Date.Now.Year & "Y" & Date.Now.Month & "M" & Date.Now.Day & "D" & Date.Now.Hour & "h" & Date.Now.Minute & "m" & Date.Now.Second & "s"
+            dataFileName = folder & "\HidTEMPerHUM_" & Date.Now.Year & "Y" & Date.Now.Month & "M" & Date.Now.Day & "D" & Date.Now.Hour & "h" & Date.Now.Minute & "m" & Date.Now.Second & "s"
 
             dataFileName = System.IO.Path.GetFullPath(dataFileName & ".csv") ''每次按開始記錄的時候 檔名是由當前時間來組成的
 
@@ -348,8 +348,8 @@ err:
         '=========================================================
 
         ''''如果檔案不存在 就創建檔案
-        If My.Computer.FileSystem.DirectoryExists(Path) = False Then
-            My.Computer.FileSystem.CreateDirectory(Path)
+        If My.Computer.FileSystem.DirectoryExists(folder) = False Then
+            My.Computer.FileSystem.CreateDirectory(folder)
         End If
         ' An empty or non-numeric box gives 0, so every row triggers a rollover.
         If ListNo > Val(cboSaveFileItems.Text) Then
@@ -359,7 +359,7 @@ err:
 
             ListNo = 1 ''每創建新的檔案 清空計數
 
-            dataFileName = Path & "\HidTEMPerHUM_" & Date.Now.Year & "Y" & Date.Now.Month & "M" & Date.Now.Day & "D" & Date.Now.Hour & "h" & Date.Now.Minute & "m" & Date.Now.Second & "s"
+            dataFileName = folder & "\HidTEMPerHUM_" & Date.Now.Year & "Y" & Date.Now.Month & "M" & Date.Now.Day & "D" & Date.Now.Hour & "h" & Date.Now.Minute & "m" & Date.Now.Second & "s"
 
             dataFileName = System.IO.Path.GetFullPath(dataFileName & ".csv") ''每次按開始記錄的時候 檔名是由當前時間來組成的
 
@@ -659,14 +659,14 @@ err:
             timeEmailCount = 0 ''時間計數清0
             If rabRportSend.Checked = True Then
 
-                Dim str_OK_or_NO, str, str2 As String
+                Dim str_OK_or_NO, reading, subject As String
                 ' The ok/total figures reflect sends before this one.
                 str_OK_or_NO = Me.TotalSend_ok & "/" & (Me.TotalSend_ok + Totalsend_err)
-                str = indexHtValue(htShowText, "Temp") & ":" & Me.LabTEMP.Text & indexHtValue(htShowText, "Hum") & ":" & Me.LabHUM.Text & indexHtValue(htShowText, "DEW") & ":" & Me.LabDEW.Text
+                reading = indexHtValue(htShowText, "Temp") & ":" & Me.LabTEMP.Text & indexHtValue(htShowText, "Hum") & ":" & Me.LabHUM.Text & indexHtValue(htShowText, "DEW") & ":" & Me.LabDEW.Text
 
-                str2 = Me.TBprefix.Text & ":" & str ''主題是由 用戶自定的前序 + 反饋字串
+                subject = Me.TBprefix.Text & ":" & reading ''主題是由 用戶自定的前序 + 反饋字串
 
-                Dim bgstr As String = str_OK_or_NO & "," & Date.Now & ": " & str
+                Dim body As String = str_OK_or_NO & "," & Date.Now & ": " & reading
 
                 ' Fields are checked in order and the first empty one is flagged, so a later error
                 ' stays unflagged until this one is filled.
@@ -696,24 +696,24 @@ err:
                 End If
                 ErrorProviderEmail.SetError(Me.TBreceiveEmail, "")
 
-                sendEmail(TBhost.Text, TBname.Text, TBpassword.Text, TBreceiveEmail.Text, str2, bgstr) ''執行發送郵件函數
+                sendEmail(TBhost.Text, TBname.Text, TBpassword.Text, TBreceiveEmail.Text, subject, body) ''執行發送郵件函數
 
-                Lab_sendemailsubject.Text = indexHtValue(htShowText, "sendSubject") & str2
+                Lab_sendemailsubject.Text = indexHtValue(htShowText, "sendSubject") & subject
 
-                Lab_sendEmailbody.Text = indexHtValue(htShowText, "sendBody") & bgstr
+                Lab_sendEmailbody.Text = indexHtValue(htShowText, "sendBody") & body
 
             ElseIf rabAlarmSend.Checked = True Then
                 ''電郵警報模式
                 If ((Val(Me.LabTEMP.Text) >= My.Settings.AlarmUperTemp) Or (Val(Me.LabTEMP.Text) <= My.Settings.AlarmLowerTemp)) Or ((Val(Me.LabHUM.Text) >= My.Settings.AlarmUperHum) Or (Val(Me.LabHUM.Text) <= My.Settings.AlarmLowerHum)) Then
                     ' Alarm limits are inclusive, unlike the strict limits used for sounds, and
                     ' readings between checks are not considered.
-                    Dim str_OK_or_NO, str, str2 As String
+                    Dim str_OK_or_NO, reading, subject As String
                     str_OK_or_NO = Me.TotalSend_ok & "/" & (Me.TotalSend_ok + Totalsend_err)
-                    str = indexHtValue(htShowText, "Temp") & ":" & Me.LabTEMP.Text & indexHtValue(htShowText, "Hum") & ":" & Me.LabHUM.Text & indexHtValue(htShowText, "DEW") & ":" & Me.LabDEW.Text
+                    reading = indexHtValue(htShowText, "Temp") & ":" & Me.LabTEMP.Text & indexHtValue(htShowText, "Hum") & ":" & Me.LabHUM.Text & indexHtValue(htShowText, "DEW") & ":" & Me.LabDEW.Text
 
-                    str2 = Me.TBprefix.Text & ":" & str ''主題是由 用戶自定的前序 + 反饋字串
+                    subject = Me.TBprefix.Text & ":" & reading ''主題是由 用戶自定的前序 + 反饋字串
 
-                    Dim bgstr As String = str_OK_or_NO & "," & Date.Now & ": " & str
+                    Dim body As String = str_OK_or_NO & "," & Date.Now & ": " & reading
 
                     If TBhost.Text = "" Then
 
@@ -741,11 +741,11 @@ err:
                     End If
                     ErrorProviderEmail.SetError(Me.TBreceiveEmail, "")
 
-                    sendEmail(TBhost.Text, TBname.Text, TBpassword.Text, TBreceiveEmail.Text, str2, bgstr) ''執行發送郵件函數
+                    sendEmail(TBhost.Text, TBname.Text, TBpassword.Text, TBreceiveEmail.Text, subject, body) ''執行發送郵件函數
 
-                    Lab_sendemailsubject.Text = indexHtValue(htShowText, "sendSubject") & str2
+                    Lab_sendemailsubject.Text = indexHtValue(htShowText, "sendSubject") & subject
 
-                    Lab_sendEmailbody.Text = indexHtValue(htShowText, "sendBody") & bgstr
+                    Lab_sendEmailbody.Text = indexHtValue(htShowText, "sendBody") & body
 
                     ' Only the alarm branch updates this label.
                     Lab_okerr.Text = str_OK_or_NO
