@@ -350,15 +350,15 @@ Partial Public Class FormMain
             Try
                 If chbtemperature.Checked Then
                     ' Val reads the leading number and stops at the unit letter.
-                    AxTChart1.Series(0).AddXY(curveNO, Val(LabTEMP.Text), FormatDateTime(Now, DateFormat.LongTime).ToString, 5)
+                    AxTChart1.Series(0).AddXY(curveNO, Val(LabTEMP.Text), FormatDateTime(Now, DateFormat.LongTime), 5)
                 End If
 
                 If chbHumidity.Checked Then
-                    AxTChart1.Series(1).AddXY(curveNO, Val(LabHUM.Text), FormatDateTime(Now, DateFormat.LongTime).ToString, 5)
+                    AxTChart1.Series(1).AddXY(curveNO, Val(LabHUM.Text), FormatDateTime(Now, DateFormat.LongTime), 5)
                 End If
 
                 If chbDewpoint.Checked Then
-                    AxTChart1.Series(2).AddXY(curveNO, Val(LabDEW.Text), FormatDateTime(Now, DateFormat.LongTime).ToString, 5)
+                    AxTChart1.Series(2).AddXY(curveNO, Val(LabDEW.Text), FormatDateTime(Now, DateFormat.LongTime), 5)
                 End If
 
             Catch ex As Exception

@@ -222,10 +222,7 @@ err:
                     If chbShowEndRecord.Checked = True Then
 
                         Try
-                            Dim forRowListNO As Integer
-
-                            forRowListNO = DataGridView1.Rows.Count - 1
-                            DataGridView1.FirstDisplayedScrollingRowIndex = forRowListNO
+                            DataGridView1.FirstDisplayedScrollingRowIndex = DataGridView1.Rows.Count - 1
                         Catch
 
                             MsgBox("DataGridView1.Rows.Count" & DataGridView1.Rows.Count)
@@ -435,7 +432,6 @@ err:
 
         MyValue = Val(txt) ''轉為數值
 
-        i = 1
         ' The comma branch covers cultures whose ToString writes a comma as the decimal separator.
         For i = 1 To Len(MyValue.ToString)
 
@@ -594,7 +590,7 @@ err:
                 ' is counted, not rethrown.
                 mail.Send(message)
             End Using
-            Me.TotalSend_ok = TotalSend_ok + 1 ''成功的寄出e-mail 計數+1
+            TotalSend_ok = TotalSend_ok + 1 ''成功的寄出e-mail 計數+1
             If chbAutoTest.Checked = True Then
                 My.Settings.TestEmailCount = My.Settings.TestEmailCount + 1
                 My.Settings.Save()
@@ -661,7 +657,7 @@ err:
 
                 Dim str_OK_or_NO, reading, subject As String
                 ' The ok/total figures reflect sends before this one.
-                str_OK_or_NO = Me.TotalSend_ok & "/" & (Me.TotalSend_ok + Totalsend_err)
+                str_OK_or_NO = TotalSend_ok & "/" & (TotalSend_ok + Totalsend_err)
                 reading = indexHtValue(htShowText, "Temp") & ":" & Me.LabTEMP.Text & indexHtValue(htShowText, "Hum") & ":" & Me.LabHUM.Text & indexHtValue(htShowText, "DEW") & ":" & Me.LabDEW.Text
 
                 subject = Me.TBprefix.Text & ":" & reading ''主題是由 用戶自定的前序 + 反饋字串
@@ -708,7 +704,7 @@ err:
                     ' Alarm limits are inclusive, unlike the strict limits used for sounds, and
                     ' readings between checks are not considered.
                     Dim str_OK_or_NO, reading, subject As String
-                    str_OK_or_NO = Me.TotalSend_ok & "/" & (Me.TotalSend_ok + Totalsend_err)
+                    str_OK_or_NO = TotalSend_ok & "/" & (TotalSend_ok + Totalsend_err)
                     reading = indexHtValue(htShowText, "Temp") & ":" & Me.LabTEMP.Text & indexHtValue(htShowText, "Hum") & ":" & Me.LabHUM.Text & indexHtValue(htShowText, "DEW") & ":" & Me.LabDEW.Text
 
                     subject = Me.TBprefix.Text & ":" & reading ''主題是由 用戶自定的前序 + 反饋字串

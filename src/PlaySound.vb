@@ -18,10 +18,8 @@ Public Class PlaySound
 
         ' A missing file is only logged to the console; nothing plays and nothing is thrown.
         If System.IO.File.Exists(fileName) Then
-            Dim strFileName As String
-            strFileName = fileName
             ' SND_SYNC blocks the calling thread until the sound ends.
-            Call PlaySound(strFileName, 0, (SND_FILENAME Or SND_SYNC))
+            Call PlaySound(fileName, 0, (SND_FILENAME Or SND_SYNC))
         Else
             Console.WriteLine("file " + fileName + "is not exists")
         End If
