@@ -237,7 +237,7 @@ err:
                         If (Val(LabTEMP.Text) > tempWavUpper) Or (Val(LabTEMP.Text) < tempWaveLower) Then
                             Dim trd As Thread ''定義執行緒
 
-                            trd = New Thread(AddressOf Me.playWaveThread)
+                            trd = New Thread(AddressOf Me.playTempWaveThread)
                             trd.Start()
                         End If
                     End If
@@ -246,7 +246,7 @@ err:
 
                             Dim trd As Thread ''定義執行緒
 
-                            trd = New Thread(AddressOf Me.playWaveThread2)
+                            trd = New Thread(AddressOf Me.playHumWaveThread)
                             trd.Start()
                         End If
                     End If
@@ -784,12 +784,12 @@ err:
         TBprefix.Text = My.Settings.setPrefix
     End Sub
 
-    Private Sub playWaveThread()
+    Private Sub playTempWaveThread()
         Dim wave As New PlaySound
         wave.playMusic(txtTempreatureWave.Text)
     End Sub
 
-    Private Sub playWaveThread2()
+    Private Sub playHumWaveThread()
         Dim wave As New PlaySound
         wave.playMusic(txtHumidityWave.Text)
     End Sub

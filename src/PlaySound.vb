@@ -9,10 +9,6 @@ Public Class PlaySound
            ByVal lpszSoundName As String, ByVal hModule As Integer, _
            ByVal dwFlags As Integer) As Integer
 
-    Sub New()
-
-    End Sub
-
 
     Sub playMusic(ByVal fileName As String)
 
